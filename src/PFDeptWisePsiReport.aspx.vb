@@ -11,7 +11,7 @@ Imports CylazaFx40.Sysatro.CAS.Domain.Util
 Imports CylazaFx40.Sysatro.CAS.Domain.DataAccess.UserPersonalization
 Imports CylazaFx40.Sysatro.CAS.Domain.DataAccess.PF
 
-Partial Class PF_PFDeptWisePsiReport
+Partial Public Class PF_PFDeptWisePsiReport
     Inherits BaseReportMode
 
 End Class
